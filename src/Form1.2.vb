@@ -6,11 +6,6 @@ Partial Public Class Form1
 
     Private SupportContact As Object
 
-    Private Declare Ansi Function GetPrivateProfileStringA Lib "kernel32" (ByVal section As String, ByVal key As String, ByVal defaultValue As String, ByVal returnedString As String, ByVal size As Integer, _
-ByVal fileName As String) As Integer
-
-    Private Declare Ansi Function WritePrivateProfileStringA Lib "kernel32" (ByVal section As String, ByVal key As String, ByVal value As String, ByVal fileName As String) As Integer
-
     Public Sub 版本检测()
         Try
             Dim 远程版本信息 As String = CStr(IniFile.GetHtml(DecryptDES(StringLookup.GetString(5442), Decode2(StringLookup.GetString(5686))) & Delimiter))

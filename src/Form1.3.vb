@@ -56,7 +56,7 @@ Partial Public Class Form1
                             ' A link is counted only if it lacks the site's own domain, its href
                             ' is not already in url, and it contains none of the listed fragments.
                             ' url serves both as the de-duplication list and as the alert text.
-                            If (vdq.LastIndexOf(ym) < 0 And url.LastIndexOf(Utilities.IniFile.GetHref(vdq)) < 0 And vdq.LastIndexOf("publicnews") < 0 And vdq.LastIndexOf("<a") < 0 And vdq.LastIndexOf("<a/") < 0 And vdq.LastIndexOf("<a >") < 0 And vdq.LastIndexOf("<a  >") < 0 And vdq.LastIndexOf("<a js") < 0 And vdq.LastIndexOf("<a style") < 0 And vdq.LastIndexOf("<a U") < 0 And vdq.LastIndexOf("<a V") < 0 And vdq.LastIndexOf("<a bdsh") < 0 And vdq.LastIndexOf("<a &") < 0) Then
+                            If (vdq.LastIndexOf(ym) < 0 And url.LastIndexOf(Utilities.IniFile.GetHref(vdq)) < 0 And vdq.LastIndexOf("publicnews") < 0 And vdq.LastIndexOf("<a/") < 0 And vdq.LastIndexOf("<a >") < 0 And vdq.LastIndexOf("<a  >") < 0 And vdq.LastIndexOf("<a js") < 0 And vdq.LastIndexOf("<a style") < 0 And vdq.LastIndexOf("<a U") < 0 And vdq.LastIndexOf("<a V") < 0 And vdq.LastIndexOf("<a bdsh") < 0 And vdq.LastIndexOf("<a &") < 0) Then
                                 url = url & vdq & "<br />"
                                 本次连接数 = 本次连接数 + 1
                             End If
@@ -184,14 +184,14 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub OnSiteRowSelected(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
+    Friend Sub OnSiteRowSelected(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         Try
             TextBox_详细日志.Text = ""
             ListView1.Items.Clear()
             Dim wid As Integer = 0
             ' Only rows with an ID above 0 load a log. The value is converted to Integer before it
             ' is joined into the query.
-            wid = CType(DataGridView1.CurrentRow.Cells("ID").Value, Integer)
+            wid = CType(DataGridView1.CurrentRow.Cells(网站id.Index).Value, Integer)
             If (wid > 0) Then
                 Dim jg As DataTable = accessdb.读取数据库("select * from 网站连接日志 where 网站id=" & wid)
                 If jg.Rows.Count > 0 Then
@@ -219,7 +219,7 @@ Partial Public Class Form1
             ' This also fires when the selection is cleared. SelectedItems(0) then throws, and the
             ' text box stays empty.
             TextBox_详细日志.Text = "本次有疑似黑链：" & ListView1.SelectedItems(0).SubItems(1).Text & "条"
-            TextBox_详细日志.Text = TextBox_详细日志.Text & Chr(&HD) & Chr(&HA) & "疑似黑链接：" & ListView1.SelectedItems(0).SubItems(3).Text & Chr(&HD) & Chr(&HA) & Chr(&HD) & Chr(&HA) & "网站全部外链接：" & ListView1.SelectedItems(0).SubItems(4).Text
+            TextBox_详细日志.Text = TextBox_详细日志.Text & Chr(&HD) & Chr(&HA) & "疑似黑链接：" & ListView1.SelectedItems(0).SubItems(2).Text & Chr(&HD) & Chr(&HA) & Chr(&HD) & Chr(&HA) & "网站全部外链接：" & ListView1.SelectedItems(0).SubItems(2).Text
         Catch ex As Exception
 
         End Try
@@ -229,8 +229,8 @@ Partial Public Class Form1
         Try
             Dim 域名 As String = ""
             Dim 编码 As String = ""
-            域名 = DataGridView1.CurrentRow.Cells("域名").Value
-            编码 = DataGridView1.CurrentRow.Cells("编码").Value
+            域名 = DataGridView1.CurrentRow.Cells(网站域名.Index).Value
+            编码 = DataGridView1.CurrentRow.Cells(Me.编码.Index).Value
             If 域名 <> "" And 编码 <> "" Then
                 Dim my As New 查看源码
                 my.编码 = 编码

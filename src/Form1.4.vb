@@ -12,10 +12,6 @@ Partial Public Class Form1
 
     Private SupportUrl As Object
 
-    Private Declare Function WritePrivateProfileStringA Lib "kernel32" _
-  (ByRef lpApplicationName As String, ByRef lpKeyName As String, _
-  ByRef lpString As String, ByRef lpFileName As String) As Integer
-
     Private Sub OnExitClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 关闭软件ToolStripMenuItem.Click
         Try
             ' Close raises FormClosing, which kills the process.
@@ -210,7 +206,7 @@ Partial Public Class Form1
             regok.reg1title = Me.ProductName
             regok.reg1url = Me.InstallPath
             regok.reg2title = Me.HelpUrl
-            regok.reg2url = Me.SupportUrl
+            regok.reg2url = Me.SupportContact
             regok.reg3title = Me.StatusMessage
             regok.reg3url = Me.FooterMessage
             regok.my硬盘号 = Delimiter
@@ -235,16 +231,16 @@ Partial Public Class Form1
             ' limit.
             _checkCount = _checkCount + 1
 
-            ' Grid column order is fixed: 0 domain, 1 name, 2 encoding, 8 previous link count, 10
-            ' site id. Reordering the columns breaks every scan and delete.
-            Dim bianma As String = DataGridView1.CurrentRow.Cells(2).Value()
+            ' Grid column order is fixed: 0 name, 1 site id, 2 domain, 3 encoding, 4 previous link
+            ' count. Reordering the columns breaks every scan and delete.
+            Dim bianma As String = DataGridView1.CurrentRow.Cells(3).Value()
             Dim shuzu As String = ""
-            Dim 域名 As String = DataGridView1.CurrentRow.Cells(0).Value()
+            Dim 域名 As String = DataGridView1.CurrentRow.Cells(2).Value()
             Dim 上去的黑连接数量 As Integer = 0
             Dim 这次黑连接数量 As Integer = 0
-            Dim 网站名称 As String = DataGridView1.CurrentRow.Cells(1).Value()
-            Dim 网站id As Object = DataGridView1.CurrentRow.Cells(10).Value()
-            上去的黑连接数量 = DataGridView1.CurrentRow.Cells(8).Value()
+            Dim 网站名称 As String = DataGridView1.CurrentRow.Cells(0).Value()
+            Dim 网站id As Object = DataGridView1.CurrentRow.Cells(1).Value()
+            上去的黑连接数量 = DataGridView1.CurrentRow.Cells(4).Value()
             ' An empty encoding or domain skips the scan, but the check count has already been
             ' raised.
             If bianma <> "" And 域名 <> "" Then
@@ -321,13 +317,13 @@ Partial Public Class Form1
 
     Private Sub OnDeleteSiteClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除该网站ToolStripMenuItem.Click
         Try
-            Dim 网站id As String = DataGridView1.CurrentRow.Cells(10).Value()
+            Dim 网站id As String = DataGridView1.CurrentRow.Cells(1).Value()
             Dim 网站编号 As Integer
             ' The id must parse as an integer before it is concatenated into the SQL. The config
             ' row and its monitoring data are both removed.
             If 网站id <> "" And Integer.TryParse(网站id, 网站编号) Then
-                执行数据库("delete from 网站配置表 where 网站id=" & 网站编号)
-                执行数据库("delete from 监控数据表 where 网站id=" & 网站编号)
+                accessdb.执行数据库("delete from 网站配置表 where 网站id=" & 网站编号)
+                accessdb.执行数据库("delete from 监控数据表 where 网站id=" & 网站编号)
                 ListView1.Items.Clear()
                 TextBox_详细日志.Text = ""
                 ' Blocks the UI thread for two seconds before the site list is reloaded.

@@ -6,9 +6,6 @@ Imports System.Text
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Declare Function GetPrivateProfileStringA Lib "kernel32" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    Private Declare Function WritePrivateProfileStringA Lib "kernel32" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
-
     Private Shared _instances As New ArrayList()
     Private Shared _desIv As Byte() = {&H12, &H34, &H56, &H78, &H90, &HAB, &HCD, &HEF}
 

@@ -32,7 +32,7 @@ Public Class 疑黑连接
             Dim b As Object = ComboBox1.Text
             ' The whole text is selected so the new font covers all of it.
             RichTextBox1.SelectAll()
-            RichTextBox1.SelectionFont = New Font("SimSun", CSng(b), FontStyle.Regular)
+            RichTextBox1.SelectionFont = New Font(CStr(b), RichTextBox1.Font.Size, FontStyle.Regular)
             RichTextBox1.SelectionLength = 0
         Catch ex As Exception
         End Try

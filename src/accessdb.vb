@@ -67,7 +67,7 @@ Public Class accessdb  'access类
         Return ds
     End Function
 
-    Shared Function 执行数据库(sqlstr As String) As Boolean   '执行sql
+    Shared Function 执行数据库(sqlstr As String, ParamArray values() As Object) As Boolean   '执行sql
 
         Dim sqlstr1 As New StringBuilder()
         Dim sqlconn As New OleDbConnection
@@ -76,6 +76,9 @@ Public Class accessdb  'access类
         Dim sb As New StringBuilder()
         sb.Append(sqlstr)
         Dim comm As New OleDbCommand(sb.ToString, sqlconn)
+        For Each value As Object In values
+            comm.Parameters.AddWithValue("?", value)
+        Next
         comm.ExecuteNonQuery()
         ' Returns True or throws; never False.
         Return True

@@ -1,0 +1,54 @@
+' Stand-in for System.Data.OleDb (Mono has no OLE DB and no registry serves an Access engine):
+' hands the work on to SQLite through Mono.Data.Sqlite. It opens the file that the connection
+' string's Data Source names and, where that file does not exist yet, creates it from schema.sql
+' beside it. The provider and the password are not used.
+Imports Mono.Data.Sqlite
+
+Namespace Global.System.Data.OleDb
+    Public Class OleDbConnection
+        Public Property ConnectionString As String
+        Friend Connection As SqliteConnection
+
+        Public Sub Open()
+            Dim source As String = ConnectionString.Substring(ConnectionString.LastIndexOf("Data Source=") + "Data Source=".Length)
+            Dim path As String = source.Split(";"c)(0).Replace("\"c, IO.Path.DirectorySeparatorChar)
+            Dim created As Boolean = Not IO.File.Exists(path)
+            Connection = New SqliteConnection("Data Source=" & path)
+            Connection.Open()
+            If created Then
+                Dim schema As String = IO.File.ReadAllText(IO.Path.Combine(IO.Path.GetDirectoryName(path), "schema.sql"))
+                Call New SqliteCommand(schema, Connection).ExecuteNonQuery()
+            End If
+        End Sub
+    End Class
+
+    Public Class OleDbCommand
+        Friend Command As SqliteCommand
+
+        Public Sub New(ByVal commandText As String, ByVal connection As OleDbConnection)
+            Command = New SqliteCommand(commandText, connection.Connection)
+        End Sub
+
+        Public ReadOnly Property Parameters As SqliteParameterCollection
+            Get
+                Return Command.Parameters
+            End Get
+        End Property
+
+        Public Function ExecuteNonQuery() As Integer
+            Return Command.ExecuteNonQuery()
+        End Function
+    End Class
+
+    Public Class OleDbDataAdapter
+        Private ReadOnly _adapter As SqliteDataAdapter
+
+        Public Sub New(ByVal selectCommand As OleDbCommand)
+            _adapter = New SqliteDataAdapter(selectCommand.Command)
+        End Sub
+
+        Public Function Fill(ByVal dataTable As DataTable) As Integer
+            Return _adapter.Fill(dataTable)
+        End Function
+    End Class
+End Namespace
