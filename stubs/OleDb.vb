@@ -29,15 +29,25 @@ Namespace Global.System.Data.OleDb
             Command = New SqliteCommand(commandText, connection.Connection)
         End Sub
 
-        Public ReadOnly Property Parameters As SqliteParameterCollection
-            Get
-                Return Command.Parameters
-            End Get
-        End Property
+        Public ReadOnly Parameters As New OleDbParameterCollection
 
+        ''' <summary>
+        ''' OLE DB binds parameters by position and ignores their names.
+        ''' </summary>
         Public Function ExecuteNonQuery() As Integer
+            For Each value As Object In Parameters.Values
+                Command.Parameters.AddWithValue(Nothing, value)
+            Next
             Return Command.ExecuteNonQuery()
         End Function
+    End Class
+
+    Public Class OleDbParameterCollection
+        Friend ReadOnly Values As New Collections.Generic.List(Of Object)
+
+        Public Sub AddWithValue(ByVal parameterName As String, ByVal value As Object)
+            Values.Add(value)
+        End Sub
     End Class
 
     Public Class OleDbDataAdapter
