@@ -15,6 +15,9 @@ Module Helpers
     ''' </summary>
     Friend Function 新主窗口() As Form1
         For Each old As Form1 In Application.OpenForms.OfType(Of Form1)().ToList()
+            ' Mono hands a disposed window the pointer's last moves, so they are taken while it is hidden.
+            old.Hide()
+            Application.DoEvents()
             old.Dispose()
         Next
         IO.File.Delete(数据库)
@@ -63,8 +66,8 @@ Module Helpers
     End Function
 
     ''' <summary>
-    ''' Runs the action on this thread; each dialog that opens meanwhile, on any thread, is added
-    ''' to 弹窗, handed to 处理 and closed.
+    ''' Runs the action on this thread; each dialog that opens meanwhile is added to 弹窗, handed
+    ''' to 处理 (outside the timer, so that its own message boxes are closed too) and closed.
     ''' </summary>
     Friend Function 关闭弹窗(action As Action, Optional 处理 As Action(Of Form) = Nothing) As List(Of Form)
         弹窗.Clear()
@@ -74,8 +77,11 @@ Module Helpers
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                     If f.Visible AndAlso Not TypeOf f Is Form1 AndAlso Not 弹窗.Contains(f) Then
                         弹窗.Add(f)
-                        If 处理 IsNot Nothing Then 处理(f)
-                        f.Invoke(New MethodInvoker(AddressOf f.Close))
+                        f.BeginInvoke(New MethodInvoker(
+                            Sub()
+                                If 处理 IsNot Nothing Then 处理(f)
+                                f.Close()
+                            End Sub))
                     End If
                 Next
             End Sub

@@ -13,7 +13,6 @@ Public Class 启动Tests
         Assert.Equal("5134", main.ToolStripButton_停止监控.Text)
         ' OnFormLoad reached 读取网站, whose first query made the database from the schema.
         Assert.Equal(5L, 读("SELECT [监控间隔] FROM [表_配置]"))
-        main.Dispose()
     End Sub
 
     <Fact>
