@@ -75,7 +75,7 @@ Module Helpers
         AddHandler timer.Tick,
             Sub()
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If f.Visible AndAlso Not TypeOf f Is Form1 AndAlso Not 弹窗.Contains(f) Then
+                    If f.Visible AndAlso f.Modal AndAlso Not TypeOf f Is Form1 AndAlso Not 弹窗.Contains(f) Then
                         弹窗.Add(f)
                         f.BeginInvoke(New MethodInvoker(
                             Sub()
