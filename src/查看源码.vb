@@ -11,7 +11,7 @@ Public Class 查看源码
                 TextBox_源码.Text = Utilities.IniFile.simhei(域名)
             End If
         Catch ex As Exception
-            TextBox_源码.Text = ex.Message
+
         End Try
     End Sub
 End Class
