@@ -38,9 +38,15 @@ Module Helpers
         Return id
     End Function
 
-    Friend Function 读(sql As String) As Object
-        Dim table As DataTable = accessdb.读取数据库(sql)
-        Return If(table.Rows.Count = 0, Nothing, table.Rows(0)(0))
+    Friend Function 读(sql As String, ParamArray values() As Object) As Object
+        Using connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & 数据库)
+            connection.Open()
+            Dim command As New Mono.Data.Sqlite.SqliteCommand(sql, connection)
+            For Each value As Object In values
+                command.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = value})
+            Next
+            Return command.ExecuteScalar()
+        End Using
     End Function
 
     ''' <summary>

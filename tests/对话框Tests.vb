@@ -15,7 +15,7 @@ Public Class 对话框Tests
                  add.Button_添加.PerformClick()
              End Sub)
         Assert.Equal(1L, 读("SELECT count(*) FROM [表_网站]"))
-        Assert.Equal("GB2312", 读("SELECT [编码] FROM [表_网站] WHERE [网站名称]='测试' AND [域名]='http://127.0.0.1:1/' AND [本次连接数]=0"))
+        Assert.Equal("GB2312", 读("SELECT [编码] FROM [表_网站] WHERE [网站名称]=? AND [域名]=? AND [本次连接数]=?", "测试", "http://127.0.0.1:1/", 0))
         Assert.IsType(Of addnews)(弹窗(0))
         Assert.Equal("MessageBoxForm", 弹窗(1).GetType().Name)
     End Sub
