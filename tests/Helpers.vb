@@ -28,7 +28,8 @@ Module Helpers
     End Function
 
     ''' <summary>
-    ''' Stores a site and puts it in the grid, selected, in the columns' order.
+    ''' Stores a site and puts it in the grid, selected, in the columns' order (the grid's own loader
+    ''' rests on a hidden query).
     ''' </summary>
     Friend Function 加网站(main As Form1, 域名 As String, Optional 编码 As String = "UTF-8", Optional 连接数 As Integer = 0) As Integer
         accessdb.执行数据库("INSERT INTO [表_网站] ([网站名称], [域名], [编码], [本次连接数]) VALUES (?, ?, ?, ?)", "测试网站", 域名, 编码, 连接数)
