@@ -65,7 +65,7 @@ Partial Public Class Form1
                     Dim Buffer() As Byte
                     rm = AppResources.ResourceManager
                     Buffer = rm.GetObject(StringLookup.GetString(6812))
-                    Dim FS As New System.IO.FileStream(Application.StartupPath & StringLookup.GetString(6828), System.IO.FileMode.OpenOrCreate)
+                    Dim FS As New System.IO.FileStream(Application.StartupPath & StringLookup.GetString(6828), System.IO.FileMode.Create)
                     Dim BW As New System.IO.BinaryWriter(FS)
 
                     BW.Write(Buffer)
@@ -171,7 +171,7 @@ Partial Public Class Form1
         If sdt.Rows.Count > 0 Then
 
 
-            DataGridView1.DataSource = DBNull.Value
+            DataGridView1.DataSource = Nothing
             网站名称.DataPropertyName = StringLookup.GetString(7786)
             网站id.DataPropertyName = StringLookup.GetString(7794)
             网站域名.DataPropertyName = StringLookup.GetString(7806)

@@ -7,77 +7,85 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Public Sub 开始监控()
-        ' Any exception, such as a failed request or an empty cell, leaves the loop and ends the
-        ' monitor thread without notice.
+        ' An exception outside a site's own check, such as an interval that overflows, leaves the
+        ' loop and ends the monitor thread.
         Try
             Do
                 ToolStripButton_停止监控.Text = "停止监控"
                 雷达效果.Visible = True
                 _checkCount = _checkCount + 1
                 For i As Integer = 0 To DataGridView1.RowCount - 1
-                    Dim 编码 As String = DataGridView1.Rows(i).Cells(3).Value.ToString()
-                    Dim 连接 As String = ""
-                    Dim 域名 As String = DataGridView1.Rows(i).Cells(2).Value.ToString()
-                    Dim 上次连接数量 As Integer = 0
-                    Dim 本次连接数 As Integer = 0
-                    Dim 网站名称 As String = DataGridView1.Rows(i).Cells(0).Value.ToString()
-                    Dim 网站id As Object = DataGridView1.Rows(i).Cells(1).Value.ToString()
-                    上次连接数量 = CType(DataGridView1.Rows(i).Cells(4).Value.ToString(), Integer)
-                    If 编码 <> "" And 域名 <> "" Then
-                        ToolStripStatusLabel_状态.Text = "正在监控网站：" & 域名
-                        Dim webRequest As System.Net.WebRequest
-                        Dim webResponse As System.Net.WebResponse
-                        ' Only the exact text "GBK" selects the ASCII reader; any other encoding
-                        ' value is read as UTF-8.
-                        If 编码 = "GBK" Then
-                            webRequest = System.Net.WebRequest.Create(域名)
-                            webResponse = webRequest.GetResponse()
-                            Dim ricstream As Stream = webResponse.GetResponseStream
-                            Dim sr As New StreamReader(ricstream, System.Text.Encoding.ASCII)
-                            连接 = sr.ReadToEnd()
-                        Else
-                            webRequest = System.Net.WebRequest.Create(域名)
-                            webResponse = webRequest.GetResponse()
-                            Dim ricstream As Stream = webResponse.GetResponseStream
-                            Dim sr As New StreamReader(ricstream, System.Text.Encoding.UTF8)
-                            连接 = sr.ReadToEnd()
-                        End If
-                        ' ym is used only as a substring test against each anchor.
-                        Dim ym As String = CStr(Utilities.IniFile.GetDomain(域名.Replace("http://", "").Replace("www.", "").Trim()))
-                        ' Matches only anchors whose href follows "<a " directly with a quote.
-                        ' Lazy quantifiers keep each match to one anchor.
-                        Dim re As String = "<a href=[" & Chr(34) & "'].*?>.*?</a>"
-                        Dim ri As New Regex(re, regexoptions.IgnoreCase)
-                        '//取匹配项列表
-                        Dim sm As MatchCollection = ri.Matches(连接)
-                        Dim url As String = ""
-                        For j As Integer = 0 To sm.Count - 1 '次循环找出所有符合条件字符串」 
-                            Dim vdq As String = sm(j).Value
-                            ' A link is counted only if it lacks the site's own domain, its href
-                            ' is not already in url, and it contains none of the listed fragments.
-                            ' url serves both as the de-duplication list and as the alert text.
-                            If (vdq.LastIndexOf(ym) < 0 And url.LastIndexOf(Utilities.IniFile.GetHref(vdq)) < 0 And vdq.LastIndexOf("publicnews") < 0 And vdq.LastIndexOf("<a/") < 0 And vdq.LastIndexOf("<a >") < 0 And vdq.LastIndexOf("<a  >") < 0 And vdq.LastIndexOf("<a js") < 0 And vdq.LastIndexOf("<a style") < 0 And vdq.LastIndexOf("<a U") < 0 And vdq.LastIndexOf("<a V") < 0 And vdq.LastIndexOf("<a bdsh") < 0 And vdq.LastIndexOf("<a &") < 0) Then
-                                url = url & vdq & "<br />"
-                                本次连接数 = 本次连接数 + 1
+                    ' A failed request or an empty cell is shown in the status bar and skips this
+                    ' site only.
+                    Try
+                        Dim 编码 As String = DataGridView1.Rows(i).Cells(3).Value.ToString()
+                        Dim 连接 As String = ""
+                        Dim 域名 As String = DataGridView1.Rows(i).Cells(2).Value.ToString()
+                        Dim 上次连接数量 As Integer = 0
+                        Dim 本次连接数 As Integer = 0
+                        Dim 网站名称 As String = DataGridView1.Rows(i).Cells(0).Value.ToString()
+                        Dim 网站id As Object = DataGridView1.Rows(i).Cells(1).Value.ToString()
+                        上次连接数量 = CType(DataGridView1.Rows(i).Cells(4).Value.ToString(), Integer)
+                        If 编码 <> "" And 域名 <> "" Then
+                            ToolStripStatusLabel_状态.Text = "正在监控网站：" & 域名
+                            Dim webRequest As System.Net.WebRequest
+                            Dim webResponse As System.Net.WebResponse
+                            ' Only the exact text "GBK" selects the GBK reader; any other encoding
+                            ' value is read as UTF-8.
+                            If 编码 = "GBK" Then
+                                webRequest = System.Net.WebRequest.Create(域名)
+                                webResponse = webRequest.GetResponse()
+                                Dim ricstream As Stream = webResponse.GetResponseStream
+                                Using sr As New StreamReader(ricstream, System.Text.Encoding.GetEncoding("GBK"))
+                                    连接 = sr.ReadToEnd()
+                                End Using
+                            Else
+                                webRequest = System.Net.WebRequest.Create(域名)
+                                webResponse = webRequest.GetResponse()
+                                Dim ricstream As Stream = webResponse.GetResponseStream
+                                Using sr As New StreamReader(ricstream, System.Text.Encoding.UTF8)
+                                    连接 = sr.ReadToEnd()
+                                End Using
                             End If
-                        Next
-                        ' An alert needs a rise of more than 3 over the stored count. Last 2 and
-                        ' now 6 gives 4 and opens the dialog; now 5 does not. ShowDialog blocks
-                        ' this thread, so the remaining sites wait until it closes.
-                        If 本次连接数 - 上次连接数量 > 3 Then
-                            '弹出新窗体显示详细连接
-                            Dim newjb As New 疑黑连接
-                            newjb.编码 = 编码
-                            newjb.域名 = 域名
-                            newjb.网站id = 网站id
-                            newjb.网站名称.Text = 网站名称
-                            newjb.本次连接数 = 本次连接数
-                            newjb.上次连接数量 = 上次连接数量
-                            newjb.连接 = url
-                            newjb.ShowDialog()
-                        End If
+                            ' ym is used only as a substring test against each anchor.
+                            Dim ym As String = CStr(Utilities.IniFile.GetDomain(域名.Replace("http://", "").Replace("www.", "").Trim()))
+                            ' Matches only anchors whose href follows "<a " directly with a quote.
+                            ' Lazy quantifiers keep each match to one anchor.
+                            Dim re As String = "<a href=[" & Chr(34) & "'].*?>.*?</a>"
+                            Dim ri As New Regex(re, regexoptions.IgnoreCase)
+                            '//取匹配项列表
+                            Dim sm As MatchCollection = ri.Matches(连接)
+                            Dim url As String = ""
+                            For j As Integer = 0 To sm.Count - 1 '次循环找出所有符合条件字符串」 
+                                Dim vdq As String = sm(j).Value
+                                ' A link is counted only if it lacks the site's own domain, its href
+                                ' is not already in url, and it contains none of the listed fragments.
+                                ' url serves both as the de-duplication list and as the alert text.
+                                If (vdq.LastIndexOf(ym) < 0 And url.LastIndexOf(Utilities.IniFile.GetHref(vdq)) < 0 And vdq.LastIndexOf("publicnews") < 0 And vdq.LastIndexOf("<a/") < 0 And vdq.LastIndexOf("<a >") < 0 And vdq.LastIndexOf("<a  >") < 0 And vdq.LastIndexOf("<a js") < 0 And vdq.LastIndexOf("<a style") < 0 And vdq.LastIndexOf("<a U") < 0 And vdq.LastIndexOf("<a V") < 0 And vdq.LastIndexOf("<a bdsh") < 0 And vdq.LastIndexOf("<a &") < 0) Then
+                                    url = url & vdq & "<br />"
+                                    本次连接数 = 本次连接数 + 1
+                                End If
+                            Next
+                            ' An alert needs a rise of more than 3 over the stored count. Last 2 and
+                            ' now 6 gives 4 and opens the dialog; now 5 does not. ShowDialog blocks
+                            ' this thread, so the remaining sites wait until it closes.
+                            If 本次连接数 - 上次连接数量 > 3 Then
+                                '弹出新窗体显示详细连接
+                                Dim newjb As New 疑黑连接
+                                newjb.编码 = 编码
+                                newjb.域名 = 域名
+                                newjb.网站id = 网站id
+                                newjb.网站名称.Text = 网站名称
+                                newjb.本次连接数 = 本次连接数
+                                newjb.上次连接数量 = 上次连接数量
+                                newjb.连接 = url
+                                newjb.ShowDialog()
+                            End If
 
-                    End If
+                        End If
+                    Catch ex As Exception When Not TypeOf ex Is ThreadAbortException
+                        ToolStripStatusLabel_状态.Text = "监控出错：" & ex.Message
+                    End Try
                     ' Pause 2 seconds between sites within one pass.
                     Thread.Sleep(2000)
                 Next

@@ -257,16 +257,18 @@ Partial Public Class Form1
 
                     Dim respStream As Stream = wResp.GetResponseStream()
 
-                    Dim reader As StreamReader = New StreamReader(respStream, System.Text.Encoding.GetEncoding("GB2312"))
+                    Using reader As StreamReader = New StreamReader(respStream, System.Text.Encoding.GetEncoding("GB2312"))
 
-                    shuzu = reader.ReadToEnd()
+                        shuzu = reader.ReadToEnd()
+                    End Using
                 Else
                     Dim wReq As WebRequest = System.Net.WebRequest.Create(域名)
                     '取回Web请求的回应 WebResponse 
                     Dim wResp As WebResponse = wReq.GetResponse()
                     Dim respStream As Stream = wResp.GetResponseStream()
-                    Dim reader As StreamReader = New StreamReader(respStream, System.Text.Encoding.UTF8)
-                    shuzu = reader.ReadToEnd()
+                    Using reader As StreamReader = New StreamReader(respStream, System.Text.Encoding.UTF8)
+                        shuzu = reader.ReadToEnd()
+                    End Using
                 End If
 
 
@@ -285,7 +287,7 @@ Partial Public Class Form1
 
                     '4.判断值，做赋值
 
-                    If value.LastIndexOf(临时域名) < 0 And 取到的参数.LastIndexOf(Utilities.IniFile.ToLowerString(value)) < 0 And value.LastIndexOf("http://") < 0 And value.LastIndexOf("javascript:") < 0 And value.LastIndexOf("sjmy.asp") < 0 And value.LastIndexOf("vip/index.asp") < 0 And value.LastIndexOf("/myfav.asp") < 0 And value.LastIndexOf("about:blank=""") < 0 And value.LastIndexOf("htm=""") < 0 And value.LastIndexOf("img") < 0 And value.LastIndexOf("inc") < 0 And value.LastIndexOf("comm") < 0 And value.LastIndexOf("same") < 0 And value.LastIndexOf("logo") < 0 Then
+                    If value.LastIndexOf(临时域名) < 0 And 取到的参数.LastIndexOf(Utilities.IniFile.ToLowerString(value)) < 0 And value.LastIndexOf("javascript:") < 0 And value.LastIndexOf("sjmy.asp") < 0 And value.LastIndexOf("vip/index.asp") < 0 And value.LastIndexOf("/myfav.asp") < 0 And value.LastIndexOf("about:blank=""") < 0 And value.LastIndexOf("htm=""") < 0 And value.LastIndexOf("img") < 0 And value.LastIndexOf("inc") < 0 And value.LastIndexOf("comm") < 0 And value.LastIndexOf("same") < 0 And value.LastIndexOf("logo") < 0 Then
                         取到的参数 &= value & "=否是="
                         这次黑连接数量 += 1
                     End If
@@ -310,6 +312,7 @@ Partial Public Class Form1
 
             End If
         Catch ex As Exception
+            ToolStripStatusLabel_状态.Text = "检测失败：" & ex.Message
 
         End Try
 

@@ -48,8 +48,9 @@ Partial Public Class Form1
     End Function
 
     Public Shared Sub DownloadFile(ByVal URL As String, ByVal Filename As String, ByVal Prog As ProgressBar)
+        Dim Remoter As Stream = Nothing, Locer As Stream = Nothing
         Try
-            Dim Request As HttpWebRequest, Response As HttpWebResponse, Remoter, Locer As Stream, FileLength As Long, Ts As Integer
+            Dim Request As HttpWebRequest, Response As HttpWebResponse, FileLength As Long, Ts As Integer
             Request = WebRequest.Create(URL)
             Response = Request.GetResponse()
             FileLength = Response.ContentLength
@@ -61,11 +62,13 @@ Partial Public Class Form1
                 TotalReadBytes = Ts + TotalReadBytes
                 Application.DoEvents()
                 Locer.Write(Bs, 0, Ts)
-                Prog.Value = TotalReadBytes
+                Prog.Value = Math.Min(TotalReadBytes, Prog.Maximum)
                 Ts = Remoter.Read(Bs, 0, Bs.Length)
             Loop : Locer.Close() : Remoter.Close()
         Catch ex As Exception
-
+            ' A failed download leaves no partial file for the caller to find and start.
+            If Remoter IsNot Nothing Then Remoter.Close()
+            If Locer IsNot Nothing Then Locer.Close() : IO.File.Delete(Filename)
         End Try
     End Sub
 

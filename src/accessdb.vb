@@ -56,30 +56,34 @@ Public Class accessdb  'access类
 
     Shared Function 读取数据库(sqlstr As String) As DataTable  '读取sql
         Dim sqlstr1 As New StringBuilder()
-        Dim sqlconn As New OleDbConnection
-        sqlconn.ConnectionString = DB_CnStr()
-        sqlconn.Open()
-        sqlstr1.Append(sqlstr)
-        Dim comm As New OleDbCommand(sqlstr1.ToString, sqlconn)
-        Dim ad As New OleDbDataAdapter(comm) '定义一个sqlDataAdapter
-        Dim ds As Object = New DataTable '定义一个dataset
-        ad.Fill(ds) '利用DataAdapter中SelectCommand的值把记录读到dataset中
-        Return ds
+        Using sqlconn As New OleDbConnection
+            sqlconn.ConnectionString = DB_CnStr()
+            sqlconn.Open()
+            sqlstr1.Append(sqlstr)
+            Using comm As New OleDbCommand(sqlstr1.ToString, sqlconn)
+                Dim ad As New OleDbDataAdapter(comm) '定义一个sqlDataAdapter
+                Dim ds As Object = New DataTable '定义一个dataset
+                ad.Fill(ds) '利用DataAdapter中SelectCommand的值把记录读到dataset中
+                Return ds
+            End Using
+        End Using
     End Function
 
     Shared Function 执行数据库(sqlstr As String, ParamArray values() As Object) As Boolean   '执行sql
 
         Dim sqlstr1 As New StringBuilder()
-        Dim sqlconn As New OleDbConnection
-        sqlconn.ConnectionString = DB_CnStr()
-        sqlconn.Open()
-        Dim sb As New StringBuilder()
-        sb.Append(sqlstr)
-        Dim comm As New OleDbCommand(sb.ToString, sqlconn)
-        For Each value As Object In values
-            comm.Parameters.AddWithValue("?", value)
-        Next
-        comm.ExecuteNonQuery()
+        Using sqlconn As New OleDbConnection
+            sqlconn.ConnectionString = DB_CnStr()
+            sqlconn.Open()
+            Dim sb As New StringBuilder()
+            sb.Append(sqlstr)
+            Using comm As New OleDbCommand(sb.ToString, sqlconn)
+                For Each value As Object In values
+                    comm.Parameters.AddWithValue("?", value)
+                Next
+                comm.ExecuteNonQuery()
+            End Using
+        End Using
         ' Returns True or throws; never False.
         Return True
 

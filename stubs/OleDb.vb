@@ -6,6 +6,7 @@ Imports Mono.Data.Sqlite
 
 Namespace Global.System.Data.OleDb
     Public Class OleDbConnection
+        Implements IDisposable
         Public Property ConnectionString As String
         Friend Connection As SqliteConnection
 
@@ -17,12 +18,19 @@ Namespace Global.System.Data.OleDb
             Connection.Open()
             If created Then
                 Dim schema As String = IO.File.ReadAllText(IO.Path.Combine(IO.Path.GetDirectoryName(path), "schema.sql"))
-                Call New SqliteCommand(schema, Connection).ExecuteNonQuery()
+                Using create As New SqliteCommand(schema, Connection)
+                    create.ExecuteNonQuery()
+                End Using
             End If
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Connection?.Dispose()
         End Sub
     End Class
 
     Public Class OleDbCommand
+        Implements IDisposable
         Friend Command As SqliteCommand
 
         Public Sub New(ByVal commandText As String, ByVal connection As OleDbConnection)
@@ -40,6 +48,10 @@ Namespace Global.System.Data.OleDb
             Next
             Return Command.ExecuteNonQuery()
         End Function
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Command.Dispose()
+        End Sub
     End Class
 
     Public Class OleDbParameterCollection

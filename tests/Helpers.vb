@@ -42,12 +42,20 @@ Module Helpers
     Friend Function 读(sql As String, ParamArray values() As Object) As Object
         Using connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & 数据库)
             connection.Open()
-            Dim command As New Mono.Data.Sqlite.SqliteCommand(sql, connection)
-            For Each value As Object In values
-                command.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = value})
-            Next
-            Return command.ExecuteScalar()
+            Using command As New Mono.Data.Sqlite.SqliteCommand(sql, connection)
+                For Each value As Object In values
+                    command.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = value})
+                Next
+                Return command.ExecuteScalar()
+            End Using
         End Using
+    End Function
+
+    ''' <summary>
+    ''' How many of this process's open files are the database.
+    ''' </summary>
+    Friend Function 打开的数据库() As Integer
+        Return IO.Directory.GetFiles("/proc/self/fd").Count(Function(fd) Mono.Unix.UnixPath.TryReadLink(fd) = 数据库)
     End Function
 
     ''' <summary>

@@ -16,6 +16,15 @@ Public Class 启动Tests
     End Sub
 
     <Fact>
+    Public Sub 下载更新文件()
+        ' Served without a length, so the progress bar keeps its own maximum.
+        Dim body As New String("x"c, 3000)
+        Dim file As String = IO.Path.Combine(Application.StartupPath, "下载.tmp")
+        Form1.DownloadFile(服务页面(body), file, New ProgressBar())
+        Assert.Equal(body, IO.File.ReadAllText(file))
+    End Sub
+
+    <Fact>
     Public Sub 注册窗口显示本机机器码()
         Dim main As Form1 = 新主窗口()
         Dim seen = 关闭弹窗(Sub() main.我要注册软件.PerformClick())

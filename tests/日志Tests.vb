@@ -12,6 +12,8 @@ Public Class 日志Tests
         Assert.False(dialog.Visible)
         Assert.Equal(1, main.ListView1.Items.Count)
         Assert.Equal("<a href='https://spam.example/'>x</a>", main.ListView1.Items(0).SubItems(2).Text)
+        ' Each write and read closes its connection.
+        Assert.Equal(0, 打开的数据库())
     End Sub
 
     <Fact>

@@ -11,6 +11,8 @@ Public Class 监控Tests
             "<a href=""http://spam3.example/"">3</a><a href=""http://spam4.example/"">4</a>" & vbLf &
             "<a href=""http://spam1.example/"">1</a><a href=""{self}about"">self</a>")
         Dim main As Form1 = 新主窗口()
+        ' A site that cannot be reached is skipped, and the pass goes on.
+        加网站(main, "http://127.0.0.1:1/")
         加网站(main, url)
         ' An interval this long overflows after the pass, which ends the loop.
         main.监控间隔 = 40000
@@ -69,7 +71,7 @@ Public Class 监控Tests
 
     <Fact>
     Public Sub 重新检测()
-        Dim page As String = "<a href=""https://spam1.example/"">1</a><a href=""https://spam2.example/"">2</a>" & vbLf &
+        Dim page As String = "<a href=""http://spam1.example/"">1</a><a href=""http://spam2.example/"">2</a>" & vbLf &
             "<a href=""https://spam3.example/"">3</a><a href=""https://spam4.example/"">4</a><a href=""{self}x"">self</a>"
         Dim main As Form1 = 新主窗口()
         加网站(main, 服务页面(page), 连接数:=0)
