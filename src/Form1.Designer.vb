@@ -35,14 +35,14 @@ Partial Class Form1
         Me.上次连接数 = New System.Windows.Forms.ColumnHeader()
         Me.本次连接数 = New System.Windows.Forms.ColumnHeader()
         Me.外站连接 = New System.Windows.Forms.ColumnHeader()
-        Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader(StringLookup.AddbwKAHg(2430))
-        Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader(StringLookup.AddbwKAHg(2450))
-        Me.ColumnHeader6 = New System.Windows.Forms.ColumnHeader(StringLookup.AddbwKAHg(2476))
-        Me.ColumnHeader7 = New System.Windows.Forms.ColumnHeader(StringLookup.AddbwKAHg(2492))
-        Me.ColumnHeader8 = New System.Windows.Forms.ColumnHeader(StringLookup.AddbwKAHg(2510))
-        Me.ColumnHeader9 = New System.Windows.Forms.ColumnHeader(StringLookup.AddbwKAHg(2530))
-        Me.ColumnHeader10 = New System.Windows.Forms.ColumnHeader(StringLookup.AddbwKAHg(2556))
-        Me.ColumnHeader11 = New System.Windows.Forms.ColumnHeader(StringLookup.AddbwKAHg(2572))
+        Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader(StringLookup.GetString(2430))
+        Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader(StringLookup.GetString(2450))
+        Me.ColumnHeader6 = New System.Windows.Forms.ColumnHeader(StringLookup.GetString(2476))
+        Me.ColumnHeader7 = New System.Windows.Forms.ColumnHeader(StringLookup.GetString(2492))
+        Me.ColumnHeader8 = New System.Windows.Forms.ColumnHeader(StringLookup.GetString(2510))
+        Me.ColumnHeader9 = New System.Windows.Forms.ColumnHeader(StringLookup.GetString(2530))
+        Me.ColumnHeader10 = New System.Windows.Forms.ColumnHeader(StringLookup.GetString(2556))
+        Me.ColumnHeader11 = New System.Windows.Forms.ColumnHeader(StringLookup.GetString(2572))
         Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me._components)
         Me.ContextMenuStrip_功能右键 = New System.Windows.Forms.ContextMenuStrip(Me._components)
         Me.显示窗口ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -82,48 +82,48 @@ Partial Class Form1
         '
         Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel2, Me.雷达效果, Me.ToolStripStatusLabel_离下次检测时间, Me.ToolStripStatusLabel_状态, Me.ToolStripStatusLabel1, Me.版本})
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 494)
-        Me.StatusStrip1.Name = StringLookup.AddbwKAHg(2590)
+        Me.StatusStrip1.Name = StringLookup.GetString(2590)
         Me.StatusStrip1.Size = New System.Drawing.Size(761, 22)
         Me.StatusStrip1.TabIndex = 0
-        Me.StatusStrip1.Text = StringLookup.AddbwKAHg(2618)
+        Me.StatusStrip1.Text = StringLookup.GetString(2618)
         '
         'ToolStripStatusLabel2
         '
         Me.ToolStripStatusLabel2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolStripStatusLabel2.Name = StringLookup.AddbwKAHg(2646)
+        Me.ToolStripStatusLabel2.Name = StringLookup.GetString(2646)
         Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(0, 17)
-        Me.ToolStripStatusLabel2.Text = StringLookup.AddbwKAHg(2692)
+        Me.ToolStripStatusLabel2.Text = StringLookup.GetString(2692)
         '
         '雷达效果
         '
-        Me.雷达效果.Image = CType(resources.GetObject(StringLookup.AddbwKAHg(2738)), System.Drawing.Image)
-        Me.雷达效果.Name = StringLookup.AddbwKAHg(2762)
+        Me.雷达效果.Image = CType(resources.GetObject(StringLookup.GetString(2738)), System.Drawing.Image)
+        Me.雷达效果.Name = StringLookup.GetString(2762)
         Me.雷达效果.Size = New System.Drawing.Size(16, 17)
         Me.雷达效果.Visible = False
         '
         'ToolStripStatusLabel_离下次检测时间
         '
-        Me.ToolStripStatusLabel_离下次检测时间.Name = StringLookup.AddbwKAHg(2774)
+        Me.ToolStripStatusLabel_离下次检测时间.Name = StringLookup.GetString(2774)
         Me.ToolStripStatusLabel_离下次检测时间.Size = New System.Drawing.Size(101, 17)
-        Me.ToolStripStatusLabel_离下次检测时间.Text = StringLookup.AddbwKAHg(2834)
+        Me.ToolStripStatusLabel_离下次检测时间.Text = StringLookup.GetString(2834)
         '
         'ToolStripStatusLabel_状态
         '
-        Me.ToolStripStatusLabel_状态.Name = StringLookup.AddbwKAHg(2854)
+        Me.ToolStripStatusLabel_状态.Name = StringLookup.GetString(2854)
         Me.ToolStripStatusLabel_状态.Size = New System.Drawing.Size(65, 17)
-        Me.ToolStripStatusLabel_状态.Text = StringLookup.AddbwKAHg(2904)
+        Me.ToolStripStatusLabel_状态.Text = StringLookup.GetString(2904)
         '
         'ToolStripStatusLabel1
         '
-        Me.ToolStripStatusLabel1.Name = StringLookup.AddbwKAHg(2918)
+        Me.ToolStripStatusLabel1.Name = StringLookup.GetString(2918)
         Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(281, 17)
-        Me.ToolStripStatusLabel1.Text = StringLookup.AddbwKAHg(2964)
+        Me.ToolStripStatusLabel1.Text = StringLookup.GetString(2964)
         '
         '版本
         '
-        Me.版本.Name = StringLookup.AddbwKAHg(3038)
+        Me.版本.Name = StringLookup.GetString(3038)
         Me.版本.Size = New System.Drawing.Size(23, 17)
-        Me.版本.Text = StringLookup.AddbwKAHg(3046)
+        Me.版本.Text = StringLookup.GetString(3046)
         Me.版本.Visible = False
         '
         'GroupBox1
@@ -133,20 +133,20 @@ Partial Class Form1
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.GroupBox1.Controls.Add(Me.DataGridView1)
         Me.GroupBox1.Location = New System.Drawing.Point(8, 28)
-        Me.GroupBox1.Name = StringLookup.AddbwKAHg(3056)
+        Me.GroupBox1.Name = StringLookup.GetString(3056)
         Me.GroupBox1.Size = New System.Drawing.Size(251, 449)
         Me.GroupBox1.TabIndex = 1
         Me.GroupBox1.TabStop = False
-        Me.GroupBox1.Text = StringLookup.AddbwKAHg(3078)
+        Me.GroupBox1.Text = StringLookup.GetString(3078)
         '
         'Label1
         '
         Me.Label1.AutoSize = True
         Me.Label1.Location = New System.Drawing.Point(90, 20)
-        Me.Label1.Name = StringLookup.AddbwKAHg(3094)
+        Me.Label1.Name = StringLookup.GetString(3094)
         Me.Label1.Size = New System.Drawing.Size(101, 12)
         Me.Label1.TabIndex = 3
-        Me.Label1.Text = StringLookup.AddbwKAHg(3110)
+        Me.Label1.Text = StringLookup.GetString(3110)
         '
         'DataGridView1
         '
@@ -162,7 +162,7 @@ Partial Class Form1
         Me.DataGridView1.Cursor = System.Windows.Forms.Cursors.Hand
         Me.DataGridView1.Location = New System.Drawing.Point(5, 15)
         Me.DataGridView1.MultiSelect = False
-        Me.DataGridView1.Name = StringLookup.AddbwKAHg(3130)
+        Me.DataGridView1.Name = StringLookup.GetString(3130)
         Me.DataGridView1.ReadOnly = True
         Me.DataGridView1.RowHeadersVisible = False
         Me.DataGridView1.RowTemplate.Height = 23
@@ -171,66 +171,66 @@ Partial Class Form1
         '
         '网站名称
         '
-        Me.网站名称.HeaderText = StringLookup.AddbwKAHg(3160)
-        Me.网站名称.Name = StringLookup.AddbwKAHg(3172)
+        Me.网站名称.HeaderText = StringLookup.GetString(3160)
+        Me.网站名称.Name = StringLookup.GetString(3172)
         Me.网站名称.ReadOnly = True
         Me.网站名称.Width = 237
         '
         '网站id
         '
-        Me.网站id.HeaderText = StringLookup.AddbwKAHg(3184)
-        Me.网站id.Name = StringLookup.AddbwKAHg(3196)
+        Me.网站id.HeaderText = StringLookup.GetString(3184)
+        Me.网站id.Name = StringLookup.GetString(3196)
         Me.网站id.ReadOnly = True
         Me.网站id.Visible = False
         '
         '网站域名
         '
-        Me.网站域名.HeaderText = StringLookup.AddbwKAHg(3208)
-        Me.网站域名.Name = StringLookup.AddbwKAHg(3220)
+        Me.网站域名.HeaderText = StringLookup.GetString(3208)
+        Me.网站域名.Name = StringLookup.GetString(3220)
         Me.网站域名.ReadOnly = True
         '
         '编码
         '
-        Me.编码.HeaderText = StringLookup.AddbwKAHg(3232)
-        Me.编码.Name = StringLookup.AddbwKAHg(3240)
+        Me.编码.HeaderText = StringLookup.GetString(3232)
+        Me.编码.Name = StringLookup.GetString(3240)
         Me.编码.ReadOnly = True
         Me.编码.Visible = False
         '
         '外连
         '
-        Me.外连.HeaderText = StringLookup.AddbwKAHg(3248)
-        Me.外连.Name = StringLookup.AddbwKAHg(3256)
+        Me.外连.HeaderText = StringLookup.GetString(3248)
+        Me.外连.Name = StringLookup.GetString(3256)
         Me.外连.ReadOnly = True
         Me.外连.Visible = False
         '
         'ContextMenuStrip_网站
         '
         Me.ContextMenuStrip_网站.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.查看源码, Me.重新检测, Me.ToolStripMenuItem1, Me.删除该网站ToolStripMenuItem})
-        Me.ContextMenuStrip_网站.Name = StringLookup.AddbwKAHg(3264)
+        Me.ContextMenuStrip_网站.Name = StringLookup.GetString(3264)
         Me.ContextMenuStrip_网站.Size = New System.Drawing.Size(167, 98)
         '
         '查看源码
         '
-        Me.查看源码.Name = StringLookup.AddbwKAHg(3306)
+        Me.查看源码.Name = StringLookup.GetString(3306)
         Me.查看源码.Size = New System.Drawing.Size(166, 22)
-        Me.查看源码.Text = StringLookup.AddbwKAHg(3318)
+        Me.查看源码.Text = StringLookup.GetString(3318)
         '
         '重新检测
         '
-        Me.重新检测.Name = StringLookup.AddbwKAHg(3336)
+        Me.重新检测.Name = StringLookup.GetString(3336)
         Me.重新检测.Size = New System.Drawing.Size(166, 22)
-        Me.重新检测.Text = StringLookup.AddbwKAHg(3348)
+        Me.重新检测.Text = StringLookup.GetString(3348)
         '
         'ToolStripMenuItem1
         '
-        Me.ToolStripMenuItem1.Name = StringLookup.AddbwKAHg(3366)
+        Me.ToolStripMenuItem1.Name = StringLookup.GetString(3366)
         Me.ToolStripMenuItem1.Size = New System.Drawing.Size(163, 6)
         '
         '删除该网站ToolStripMenuItem
         '
-        Me.删除该网站ToolStripMenuItem.Name = StringLookup.AddbwKAHg(3406)
+        Me.删除该网站ToolStripMenuItem.Name = StringLookup.GetString(3406)
         Me.删除该网站ToolStripMenuItem.Size = New System.Drawing.Size(166, 22)
-        Me.删除该网站ToolStripMenuItem.Text = StringLookup.AddbwKAHg(3454)
+        Me.删除该网站ToolStripMenuItem.Text = StringLookup.GetString(3454)
         '
         'GroupBox2
         '
@@ -241,11 +241,11 @@ Partial Class Form1
         Me.GroupBox2.Controls.Add(Me.TextBox_详细日志)
         Me.GroupBox2.Controls.Add(Me.ListView1)
         Me.GroupBox2.Location = New System.Drawing.Point(265, 28)
-        Me.GroupBox2.Name = StringLookup.AddbwKAHg(3474)
+        Me.GroupBox2.Name = StringLookup.GetString(3474)
         Me.GroupBox2.Size = New System.Drawing.Size(487, 449)
         Me.GroupBox2.TabIndex = 1
         Me.GroupBox2.TabStop = False
-        Me.GroupBox2.Text = StringLookup.AddbwKAHg(3496)
+        Me.GroupBox2.Text = StringLookup.GetString(3496)
         '
         'WebBrowser_ad1
         '
@@ -253,7 +253,7 @@ Partial Class Form1
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.WebBrowser_ad1.Location = New System.Drawing.Point(6, 211)
         Me.WebBrowser_ad1.Margin = New System.Windows.Forms.Padding(0)
-        Me.WebBrowser_ad1.Name = StringLookup.AddbwKAHg(3508)
+        Me.WebBrowser_ad1.Name = StringLookup.GetString(3508)
         Me.WebBrowser_ad1.ScrollBarsEnabled = False
         Me.WebBrowser_ad1.Size = New System.Drawing.Size(478, 10)
         Me.WebBrowser_ad1.TabIndex = 2
@@ -266,7 +266,7 @@ Partial Class Form1
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.TextBox_详细日志.Location = New System.Drawing.Point(6, 223)
         Me.TextBox_详细日志.Multiline = True
-        Me.TextBox_详细日志.Name = StringLookup.AddbwKAHg(3540)
+        Me.TextBox_详细日志.Name = StringLookup.GetString(3540)
         Me.TextBox_详细日志.ScrollBars = System.Windows.Forms.ScrollBars.Both
         Me.TextBox_详细日志.Size = New System.Drawing.Size(475, 220)
         Me.TextBox_详细日志.TabIndex = 1
@@ -278,11 +278,11 @@ Partial Class Form1
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ID, Me.时间, Me.上次连接数, Me.本次连接数, Me.外站连接})
         Me.ListView1.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ListView1.Font = New System.Drawing.Font(StringLookup.AddbwKAHg(3568), 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.ListView1.Font = New System.Drawing.Font(StringLookup.GetString(3568), 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.ListView1.FullRowSelect = True
         Me.ListView1.GridLines = True
         Me.ListView1.Location = New System.Drawing.Point(6, 15)
-        Me.ListView1.Name = StringLookup.AddbwKAHg(3576)
+        Me.ListView1.Name = StringLookup.GetString(3576)
         Me.ListView1.Size = New System.Drawing.Size(475, 194)
         Me.ListView1.TabIndex = 0
         Me.ListView1.UseCompatibleStateImageBehavior = False
@@ -290,205 +290,205 @@ Partial Class Form1
         '
         'ID
         '
-        Me.ID.Text = StringLookup.AddbwKAHg(3598)
+        Me.ID.Text = StringLookup.GetString(3598)
         Me.ID.Width = 40
         '
         '时间
         '
-        Me.时间.Text = StringLookup.AddbwKAHg(3606)
+        Me.时间.Text = StringLookup.GetString(3606)
         Me.时间.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.时间.Width = 149
         '
         '上次连接数
         '
-        Me.上次连接数.Text = StringLookup.AddbwKAHg(3614)
+        Me.上次连接数.Text = StringLookup.GetString(3614)
         Me.上次连接数.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.上次连接数.Width = 85
         '
         '本次连接数
         '
-        Me.本次连接数.Text = StringLookup.AddbwKAHg(3628)
+        Me.本次连接数.Text = StringLookup.GetString(3628)
         Me.本次连接数.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.本次连接数.Width = 87
         '
         '外站连接
         '
-        Me.外站连接.Text = StringLookup.AddbwKAHg(3642)
+        Me.外站连接.Text = StringLookup.GetString(3642)
         Me.外站连接.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.外站连接.Width = 340
         '
         'ColumnHeader4
         '
-        Me.ColumnHeader4.Text = StringLookup.AddbwKAHg(3654)
+        Me.ColumnHeader4.Text = StringLookup.GetString(3654)
         Me.ColumnHeader4.Width = 67
         '
         'ColumnHeader5
         '
-        Me.ColumnHeader5.Text = StringLookup.AddbwKAHg(3662)
+        Me.ColumnHeader5.Text = StringLookup.GetString(3662)
         Me.ColumnHeader5.Width = 345
         '
         'ColumnHeader6
         '
-        Me.ColumnHeader6.Text = StringLookup.AddbwKAHg(3670)
+        Me.ColumnHeader6.Text = StringLookup.GetString(3670)
         Me.ColumnHeader6.Width = 100
         '
         'ColumnHeader7
         '
-        Me.ColumnHeader7.Text = StringLookup.AddbwKAHg(3682)
+        Me.ColumnHeader7.Text = StringLookup.GetString(3682)
         Me.ColumnHeader7.Width = 120
         '
         'ColumnHeader8
         '
-        Me.ColumnHeader8.Text = StringLookup.AddbwKAHg(3690)
+        Me.ColumnHeader8.Text = StringLookup.GetString(3690)
         Me.ColumnHeader8.Width = 67
         '
         'ColumnHeader9
         '
-        Me.ColumnHeader9.Text = StringLookup.AddbwKAHg(3698)
+        Me.ColumnHeader9.Text = StringLookup.GetString(3698)
         Me.ColumnHeader9.Width = 345
         '
         'ColumnHeader10
         '
-        Me.ColumnHeader10.Text = StringLookup.AddbwKAHg(3706)
+        Me.ColumnHeader10.Text = StringLookup.GetString(3706)
         Me.ColumnHeader10.Width = 100
         '
         'ColumnHeader11
         '
-        Me.ColumnHeader11.Text = StringLookup.AddbwKAHg(3718)
+        Me.ColumnHeader11.Text = StringLookup.GetString(3718)
         Me.ColumnHeader11.Width = 120
         '
         'NotifyIcon1
         '
         Me.NotifyIcon1.ContextMenuStrip = Me.ContextMenuStrip_功能右键
-        Me.NotifyIcon1.Icon = CType(resources.GetObject(StringLookup.AddbwKAHg(3726)), System.Drawing.Icon)
-        Me.NotifyIcon1.Text = StringLookup.AddbwKAHg(3762)
+        Me.NotifyIcon1.Icon = CType(resources.GetObject(StringLookup.GetString(3726)), System.Drawing.Icon)
+        Me.NotifyIcon1.Text = StringLookup.GetString(3762)
         Me.NotifyIcon1.Visible = True
         '
         'ContextMenuStrip_功能右键
         '
         Me.ContextMenuStrip_功能右键.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.显示窗口ToolStripMenuItem, Me.添加新网站ToolStripMenuItem, Me.软件配置ToolStripMenuItem, Me.ToolStripMenuItem2, Me.关闭软件ToolStripMenuItem})
-        Me.ContextMenuStrip_功能右键.Name = StringLookup.AddbwKAHg(3786)
+        Me.ContextMenuStrip_功能右键.Name = StringLookup.GetString(3786)
         Me.ContextMenuStrip_功能右键.Size = New System.Drawing.Size(131, 98)
         '
         '显示窗口ToolStripMenuItem
         '
-        Me.显示窗口ToolStripMenuItem.Image = CType(resources.GetObject(StringLookup.AddbwKAHg(3832)), System.Drawing.Image)
-        Me.显示窗口ToolStripMenuItem.Name = StringLookup.AddbwKAHg(3890)
+        Me.显示窗口ToolStripMenuItem.Image = CType(resources.GetObject(StringLookup.GetString(3832)), System.Drawing.Image)
+        Me.显示窗口ToolStripMenuItem.Name = StringLookup.GetString(3890)
         Me.显示窗口ToolStripMenuItem.Size = New System.Drawing.Size(130, 22)
-        Me.显示窗口ToolStripMenuItem.Text = StringLookup.AddbwKAHg(3936)
+        Me.显示窗口ToolStripMenuItem.Text = StringLookup.GetString(3936)
         '
         '添加新网站ToolStripMenuItem
         '
-        Me.添加新网站ToolStripMenuItem.Image = CType(resources.GetObject(StringLookup.AddbwKAHg(3948)), System.Drawing.Image)
-        Me.添加新网站ToolStripMenuItem.Name = StringLookup.AddbwKAHg(4008)
+        Me.添加新网站ToolStripMenuItem.Image = CType(resources.GetObject(StringLookup.GetString(3948)), System.Drawing.Image)
+        Me.添加新网站ToolStripMenuItem.Name = StringLookup.GetString(4008)
         Me.添加新网站ToolStripMenuItem.Size = New System.Drawing.Size(130, 22)
-        Me.添加新网站ToolStripMenuItem.Text = StringLookup.AddbwKAHg(4056)
+        Me.添加新网站ToolStripMenuItem.Text = StringLookup.GetString(4056)
         '
         '软件配置ToolStripMenuItem
         '
-        Me.软件配置ToolStripMenuItem.Image = CType(resources.GetObject(StringLookup.AddbwKAHg(4070)), System.Drawing.Image)
-        Me.软件配置ToolStripMenuItem.Name = StringLookup.AddbwKAHg(4128)
+        Me.软件配置ToolStripMenuItem.Image = CType(resources.GetObject(StringLookup.GetString(4070)), System.Drawing.Image)
+        Me.软件配置ToolStripMenuItem.Name = StringLookup.GetString(4128)
         Me.软件配置ToolStripMenuItem.Size = New System.Drawing.Size(130, 22)
-        Me.软件配置ToolStripMenuItem.Text = StringLookup.AddbwKAHg(4174)
+        Me.软件配置ToolStripMenuItem.Text = StringLookup.GetString(4174)
         '
         'ToolStripMenuItem2
         '
-        Me.ToolStripMenuItem2.Name = StringLookup.AddbwKAHg(4186)
+        Me.ToolStripMenuItem2.Name = StringLookup.GetString(4186)
         Me.ToolStripMenuItem2.Size = New System.Drawing.Size(127, 6)
         '
         '关闭软件ToolStripMenuItem
         '
-        Me.关闭软件ToolStripMenuItem.Image = CType(resources.GetObject(StringLookup.AddbwKAHg(4226)), System.Drawing.Image)
-        Me.关闭软件ToolStripMenuItem.Name = StringLookup.AddbwKAHg(4284)
+        Me.关闭软件ToolStripMenuItem.Image = CType(resources.GetObject(StringLookup.GetString(4226)), System.Drawing.Image)
+        Me.关闭软件ToolStripMenuItem.Name = StringLookup.GetString(4284)
         Me.关闭软件ToolStripMenuItem.Size = New System.Drawing.Size(130, 22)
-        Me.关闭软件ToolStripMenuItem.Text = StringLookup.AddbwKAHg(4330)
+        Me.关闭软件ToolStripMenuItem.Text = StringLookup.GetString(4330)
         '
         'ToolStrip1
         '
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripDropDownButton1, Me.ToolStripButton_停止监控, Me.我要注册软件})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
-        Me.ToolStrip1.Name = StringLookup.AddbwKAHg(4342)
+        Me.ToolStrip1.Name = StringLookup.GetString(4342)
         Me.ToolStrip1.Size = New System.Drawing.Size(761, 25)
         Me.ToolStrip1.TabIndex = 2
-        Me.ToolStrip1.Text = StringLookup.AddbwKAHg(4366)
+        Me.ToolStrip1.Text = StringLookup.GetString(4366)
         '
         'ToolStripButton1
         '
-        Me.ToolStripButton1.Image = CType(resources.GetObject(StringLookup.AddbwKAHg(4390)), System.Drawing.Image)
+        Me.ToolStripButton1.Image = CType(resources.GetObject(StringLookup.GetString(4390)), System.Drawing.Image)
         Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton1.Name = StringLookup.AddbwKAHg(4438)
+        Me.ToolStripButton1.Name = StringLookup.GetString(4438)
         Me.ToolStripButton1.Size = New System.Drawing.Size(73, 22)
-        Me.ToolStripButton1.Text = StringLookup.AddbwKAHg(4474)
+        Me.ToolStripButton1.Text = StringLookup.GetString(4474)
         '
         'ToolStripButton2
         '
-        Me.ToolStripButton2.Image = CType(resources.GetObject(StringLookup.AddbwKAHg(4486)), System.Drawing.Image)
+        Me.ToolStripButton2.Image = CType(resources.GetObject(StringLookup.GetString(4486)), System.Drawing.Image)
         Me.ToolStripButton2.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton2.Name = StringLookup.AddbwKAHg(4534)
+        Me.ToolStripButton2.Name = StringLookup.GetString(4534)
         Me.ToolStripButton2.Size = New System.Drawing.Size(73, 22)
-        Me.ToolStripButton2.Text = StringLookup.AddbwKAHg(4570)
+        Me.ToolStripButton2.Text = StringLookup.GetString(4570)
         '
         'ToolStripDropDownButton1
         '
         Me.ToolStripDropDownButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.皮肤1ToolStripMenuItem, Me.皮肤2ToolStripMenuItem, Me.皮肤3ToolStripMenuItem, Me.皮肤4ToolStripMenuItem, Me.皮肤5ToolStripMenuItem, Me.无皮肤ToolStripMenuItem})
-        Me.ToolStripDropDownButton1.Image = CType(resources.GetObject(StringLookup.AddbwKAHg(4582)), System.Drawing.Image)
+        Me.ToolStripDropDownButton1.Image = CType(resources.GetObject(StringLookup.GetString(4582)), System.Drawing.Image)
         Me.ToolStripDropDownButton1.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripDropDownButton1.Name = StringLookup.AddbwKAHg(4646)
+        Me.ToolStripDropDownButton1.Name = StringLookup.GetString(4646)
         Me.ToolStripDropDownButton1.Size = New System.Drawing.Size(82, 22)
-        Me.ToolStripDropDownButton1.Text = StringLookup.AddbwKAHg(4698)
+        Me.ToolStripDropDownButton1.Text = StringLookup.GetString(4698)
         '
         '皮肤1ToolStripMenuItem
         '
-        Me.皮肤1ToolStripMenuItem.Name = StringLookup.AddbwKAHg(4710)
+        Me.皮肤1ToolStripMenuItem.Name = StringLookup.GetString(4710)
         Me.皮肤1ToolStripMenuItem.Size = New System.Drawing.Size(106, 22)
-        Me.皮肤1ToolStripMenuItem.Text = StringLookup.AddbwKAHg(4754)
+        Me.皮肤1ToolStripMenuItem.Text = StringLookup.GetString(4754)
         '
         '皮肤2ToolStripMenuItem
         '
-        Me.皮肤2ToolStripMenuItem.Name = StringLookup.AddbwKAHg(4764)
+        Me.皮肤2ToolStripMenuItem.Name = StringLookup.GetString(4764)
         Me.皮肤2ToolStripMenuItem.Size = New System.Drawing.Size(106, 22)
-        Me.皮肤2ToolStripMenuItem.Text = StringLookup.AddbwKAHg(4808)
+        Me.皮肤2ToolStripMenuItem.Text = StringLookup.GetString(4808)
         '
         '皮肤3ToolStripMenuItem
         '
-        Me.皮肤3ToolStripMenuItem.Name = StringLookup.AddbwKAHg(4818)
+        Me.皮肤3ToolStripMenuItem.Name = StringLookup.GetString(4818)
         Me.皮肤3ToolStripMenuItem.Size = New System.Drawing.Size(106, 22)
-        Me.皮肤3ToolStripMenuItem.Text = StringLookup.AddbwKAHg(4862)
+        Me.皮肤3ToolStripMenuItem.Text = StringLookup.GetString(4862)
         '
         '皮肤4ToolStripMenuItem
         '
-        Me.皮肤4ToolStripMenuItem.Name = StringLookup.AddbwKAHg(4872)
+        Me.皮肤4ToolStripMenuItem.Name = StringLookup.GetString(4872)
         Me.皮肤4ToolStripMenuItem.Size = New System.Drawing.Size(106, 22)
-        Me.皮肤4ToolStripMenuItem.Text = StringLookup.AddbwKAHg(4916)
+        Me.皮肤4ToolStripMenuItem.Text = StringLookup.GetString(4916)
         '
         '皮肤5ToolStripMenuItem
         '
-        Me.皮肤5ToolStripMenuItem.Name = StringLookup.AddbwKAHg(4926)
+        Me.皮肤5ToolStripMenuItem.Name = StringLookup.GetString(4926)
         Me.皮肤5ToolStripMenuItem.Size = New System.Drawing.Size(106, 22)
-        Me.皮肤5ToolStripMenuItem.Text = StringLookup.AddbwKAHg(4970)
+        Me.皮肤5ToolStripMenuItem.Text = StringLookup.GetString(4970)
         '
         '无皮肤ToolStripMenuItem
         '
         Me.无皮肤ToolStripMenuItem.Checked = True
         Me.无皮肤ToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.无皮肤ToolStripMenuItem.Name = StringLookup.AddbwKAHg(4980)
+        Me.无皮肤ToolStripMenuItem.Name = StringLookup.GetString(4980)
         Me.无皮肤ToolStripMenuItem.Size = New System.Drawing.Size(106, 22)
-        Me.无皮肤ToolStripMenuItem.Text = StringLookup.AddbwKAHg(5024)
+        Me.无皮肤ToolStripMenuItem.Text = StringLookup.GetString(5024)
         '
         'ToolStripButton_停止监控
         '
-        Me.ToolStripButton_停止监控.Image = CType(resources.GetObject(StringLookup.AddbwKAHg(5034)), System.Drawing.Image)
+        Me.ToolStripButton_停止监控.Image = CType(resources.GetObject(StringLookup.GetString(5034)), System.Drawing.Image)
         Me.ToolStripButton_停止监控.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton_停止监控.Name = StringLookup.AddbwKAHg(5090)
+        Me.ToolStripButton_停止监控.Name = StringLookup.GetString(5090)
         Me.ToolStripButton_停止监控.Size = New System.Drawing.Size(73, 22)
-        Me.ToolStripButton_停止监控.Text = StringLookup.AddbwKAHg(5134)
+        Me.ToolStripButton_停止监控.Text = StringLookup.GetString(5134)
         '
         '我要注册软件
         '
-        Me.我要注册软件.Image = CType(resources.GetObject(StringLookup.AddbwKAHg(5146)), System.Drawing.Image)
-        Me.我要注册软件.Name = StringLookup.AddbwKAHg(5174)
+        Me.我要注册软件.Image = CType(resources.GetObject(StringLookup.GetString(5146)), System.Drawing.Image)
+        Me.我要注册软件.Name = StringLookup.GetString(5174)
         Me.我要注册软件.Size = New System.Drawing.Size(69, 22)
-        Me.我要注册软件.Text = StringLookup.AddbwKAHg(5190)
+        Me.我要注册软件.Text = StringLookup.GetString(5190)
         '
         'SkinEngine1
         '
@@ -502,7 +502,7 @@ Partial Class Form1
         'ProgressBar1
         '
         Me.ProgressBar1.Location = New System.Drawing.Point(430, 11)
-        Me.ProgressBar1.Name = StringLookup.AddbwKAHg(5202)
+        Me.ProgressBar1.Name = StringLookup.GetString(5202)
         Me.ProgressBar1.Size = New System.Drawing.Size(100, 11)
         Me.ProgressBar1.TabIndex = 3
         Me.ProgressBar1.Visible = False
@@ -512,17 +512,17 @@ Partial Class Form1
         Me.Label_公告.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Label_公告.AutoSize = True
         Me.Label_公告.Location = New System.Drawing.Point(12, 480)
-        Me.Label_公告.Name = StringLookup.AddbwKAHg(5230)
+        Me.Label_公告.Name = StringLookup.GetString(5230)
         Me.Label_公告.Size = New System.Drawing.Size(35, 12)
         Me.Label_公告.TabIndex = 4
-        Me.Label_公告.Text = StringLookup.AddbwKAHg(5250)
+        Me.Label_公告.Text = StringLookup.GetString(5250)
         '
         'WebBrowser_ad2
         '
         Me.WebBrowser_ad2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.WebBrowser_ad2.Location = New System.Drawing.Point(12, 457)
         Me.WebBrowser_ad2.Margin = New System.Windows.Forms.Padding(0)
-        Me.WebBrowser_ad2.Name = StringLookup.AddbwKAHg(5260)
+        Me.WebBrowser_ad2.Name = StringLookup.GetString(5260)
         Me.WebBrowser_ad2.ScrollBarsEnabled = False
         Me.WebBrowser_ad2.Size = New System.Drawing.Size(241, 14)
         Me.WebBrowser_ad2.TabIndex = 4
@@ -531,7 +531,7 @@ Partial Class Form1
         'WebBrowser_CPU序列号
         '
         Me.WebBrowser_CPU序列号.Location = New System.Drawing.Point(639, 477)
-        Me.WebBrowser_CPU序列号.Name = StringLookup.AddbwKAHg(5292)
+        Me.WebBrowser_CPU序列号.Name = StringLookup.GetString(5292)
         Me.WebBrowser_CPU序列号.Size = New System.Drawing.Size(54, 15)
         Me.WebBrowser_CPU序列号.TabIndex = 5
         Me.WebBrowser_CPU序列号.Visible = False
@@ -539,7 +539,7 @@ Partial Class Form1
         'WebBrowser_tj
         '
         Me.WebBrowser_tj.Location = New System.Drawing.Point(695, 477)
-        Me.WebBrowser_tj.Name = StringLookup.AddbwKAHg(5330)
+        Me.WebBrowser_tj.Name = StringLookup.GetString(5330)
         Me.WebBrowser_tj.Size = New System.Drawing.Size(54, 15)
         Me.WebBrowser_tj.TabIndex = 5
         Me.WebBrowser_tj.Visible = False
@@ -558,10 +558,10 @@ Partial Class Form1
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.StatusStrip1)
-        Me.Icon = CType(resources.GetObject(StringLookup.AddbwKAHg(5360)), System.Drawing.Icon)
-        Me.Name = StringLookup.AddbwKAHg(5384)
+        Me.Icon = CType(resources.GetObject(StringLookup.GetString(5360)), System.Drawing.Icon)
+        Me.Name = StringLookup.GetString(5384)
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = StringLookup.AddbwKAHg(5398)
+        Me.Text = StringLookup.GetString(5398)
         Me.StatusStrip1.ResumeLayout(False)
         Me.StatusStrip1.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)

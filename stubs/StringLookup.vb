@@ -5,9 +5,5 @@ Namespace Global.StringResources
         Public Shared Function GetString(ByVal index As Integer) As String
             Return index.ToString()
         End Function
-
-        Public Shared Function AddbwKAHg(ByVal index As Integer) As String
-            Return GetString(index)
-        End Function
     End Class
 End Namespace
