@@ -24,7 +24,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnTrayShowClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加新网站ToolStripMenuItem.Click
+    Private Sub OnTrayAddSiteClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加新网站ToolStripMenuItem.Click
         Try
             显示窗口()
             ' Shows the window first so the dialog opens over a visible form.
@@ -35,7 +35,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnTrayShowAndWatchClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 软件配置ToolStripMenuItem.Click
+    Private Sub OnTraySettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 软件配置ToolStripMenuItem.Click
         Try
             显示窗口()
             OpenSettingsDialog(Nothing, Nothing)
@@ -70,7 +70,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnSaveIniEntryOne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 无皮肤ToolStripMenuItem.Click
+    Private Sub OnNoSkinClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 无皮肤ToolStripMenuItem.Click
         Try
             '是否取消皮肤
             Utilities.IniFile.WriteEntry("False")
@@ -80,7 +80,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnSaveIniEntryTwo(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 皮肤1ToolStripMenuItem.Click
+    Private Sub OnSkin1Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 皮肤1ToolStripMenuItem.Click
         Try
             Utilities.IniFile.WriteEntry("WELVENIX.ssk")
         Catch ex As Exception
@@ -89,7 +89,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnSaveIniEntryThree(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 皮肤2ToolStripMenuItem.Click
+    Private Sub OnSkin2Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 皮肤2ToolStripMenuItem.Click
         Try
             Utilities.IniFile.WriteEntry("MACOS.ssk")
         Catch ex As Exception
@@ -98,7 +98,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnSaveIniEntryFour(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 皮肤3ToolStripMenuItem.Click
+    Private Sub OnSkin3Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 皮肤3ToolStripMenuItem.Click
         Try
             Utilities.IniFile.WriteEntry("greenday.ssk")
         Catch ex As Exception
@@ -107,7 +107,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnSaveIniEntryFive(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 皮肤4ToolStripMenuItem.Click
+    Private Sub OnSkin4Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 皮肤4ToolStripMenuItem.Click
         Try
             Utilities.IniFile.WriteEntry("我的最爱.ssk")
         Catch ex As Exception
@@ -116,7 +116,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnSaveIniEntrySix(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 皮肤5ToolStripMenuItem.Click
+    Private Sub OnSkin5Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 皮肤5ToolStripMenuItem.Click
         Try
             Utilities.IniFile.WriteEntry("中国风.ssk")
         Catch ex As Exception

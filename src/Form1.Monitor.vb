@@ -222,7 +222,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub CopySelectedLogDetails(sender As System.Object, e As System.EventArgs) Handles ListView1.SelectedIndexChanged
+    Private Sub ShowSelectedLogDetails(sender As System.Object, e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         Try
             ' This also fires when the selection is cleared. SelectedItems(0) then throws, and the
             ' text box stays empty.
@@ -275,7 +275,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub OnTrayIconClick(sender As System.Object, e As MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
+    Private Sub OnTrayIconDoubleClick(sender As System.Object, e As MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
         Try
             显示窗口()
         Catch ex As Exception
