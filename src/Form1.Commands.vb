@@ -231,16 +231,14 @@ Partial Public Class Form1
             ' limit.
             _checkCount = _checkCount + 1
 
-            ' Grid column order is fixed: 0 name, 1 site id, 2 domain, 3 encoding, 4 previous link
-            ' count. Reordering the columns breaks every scan and delete.
-            Dim bianma As String = DataGridView1.CurrentRow.Cells(3).Value()
+            Dim bianma As String = DataGridView1.CurrentRow.Cells(Me.编码.Index).Value()
             Dim shuzu As String = ""
-            Dim 域名 As String = DataGridView1.CurrentRow.Cells(2).Value()
+            Dim 域名 As String = DataGridView1.CurrentRow.Cells(网站域名.Index).Value()
             Dim 上去的黑连接数量 As Integer = 0
             Dim 这次黑连接数量 As Integer = 0
-            Dim 网站名称 As String = DataGridView1.CurrentRow.Cells(0).Value()
-            Dim 网站id As Object = DataGridView1.CurrentRow.Cells(1).Value()
-            上去的黑连接数量 = DataGridView1.CurrentRow.Cells(4).Value()
+            Dim 网站名称 As String = DataGridView1.CurrentRow.Cells(Me.网站名称.Index).Value()
+            Dim 网站id As Object = DataGridView1.CurrentRow.Cells(Me.网站id.Index).Value()
+            上去的黑连接数量 = DataGridView1.CurrentRow.Cells(外连.Index).Value()
             ' An empty encoding or domain skips the scan, but the check count has already been
             ' raised.
             If bianma <> "" And 域名 <> "" Then
@@ -320,7 +318,7 @@ Partial Public Class Form1
 
     Private Sub OnDeleteSiteClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除该网站ToolStripMenuItem.Click
         Try
-            Dim 网站id As String = DataGridView1.CurrentRow.Cells(1).Value()
+            Dim 网站id As String = DataGridView1.CurrentRow.Cells(Me.网站id.Index).Value()
             Dim 网站编号 As Integer
             ' The id must parse as an integer before it is concatenated into the SQL. The config
             ' row and its monitoring data are both removed.

@@ -18,14 +18,14 @@ Partial Public Class Form1
                     ' A failed request or an empty cell is shown in the status bar and skips this
                     ' site only.
                     Try
-                        Dim 编码 As String = DataGridView1.Rows(i).Cells(3).Value.ToString()
+                        Dim 编码 As String = DataGridView1.Rows(i).Cells(Me.编码.Index).Value.ToString()
                         Dim 连接 As String = ""
-                        Dim 域名 As String = DataGridView1.Rows(i).Cells(2).Value.ToString()
+                        Dim 域名 As String = DataGridView1.Rows(i).Cells(网站域名.Index).Value.ToString()
                         Dim 上次连接数量 As Integer = 0
                         Dim 本次连接数 As Integer = 0
-                        Dim 网站名称 As String = DataGridView1.Rows(i).Cells(0).Value.ToString()
-                        Dim 网站id As Object = DataGridView1.Rows(i).Cells(1).Value.ToString()
-                        上次连接数量 = CType(DataGridView1.Rows(i).Cells(4).Value.ToString(), Integer)
+                        Dim 网站名称 As String = DataGridView1.Rows(i).Cells(Me.网站名称.Index).Value.ToString()
+                        Dim 网站id As Object = DataGridView1.Rows(i).Cells(Me.网站id.Index).Value.ToString()
+                        上次连接数量 = CType(DataGridView1.Rows(i).Cells(外连.Index).Value.ToString(), Integer)
                         If 编码 <> "" And 域名 <> "" Then
                             ToolStripStatusLabel_状态.Text = "正在监控网站：" & 域名
                             Dim webRequest As System.Net.WebRequest
