@@ -270,7 +270,7 @@ Partial Public Class Form1
                 End If
 
 
-                Dim 临时域名 As String = CStr(Utilities.IniFile.ToLowerText(域名.Replace("http://", "").Replace("www.", "").Trim()))
+                Dim 临时域名 As String = 域名.Replace("http://", "").Replace("www.", "").Trim().ToLower()
 
 
                 ' The lazy match takes each anchor from "<a" to its first "</a>",
@@ -285,7 +285,7 @@ Partial Public Class Form1
 
                     '4.判断值，做赋值
 
-                    If value.LastIndexOf(临时域名) < 0 And 取到的参数.LastIndexOf(Utilities.IniFile.ToLowerString(value)) < 0 And value.LastIndexOf("javascript:") < 0 And value.LastIndexOf("sjmy.asp") < 0 And value.LastIndexOf("vip/index.asp") < 0 And value.LastIndexOf("/myfav.asp") < 0 And value.LastIndexOf("about:blank=""") < 0 And value.LastIndexOf("htm=""") < 0 And value.LastIndexOf("img") < 0 And value.LastIndexOf("inc") < 0 And value.LastIndexOf("comm") < 0 And value.LastIndexOf("same") < 0 And value.LastIndexOf("logo") < 0 Then
+                    If value.LastIndexOf(临时域名) < 0 And 取到的参数.LastIndexOf(value.ToLower()) < 0 And value.LastIndexOf("javascript:") < 0 And value.LastIndexOf("sjmy.asp") < 0 And value.LastIndexOf("vip/index.asp") < 0 And value.LastIndexOf("/myfav.asp") < 0 And value.LastIndexOf("about:blank=""") < 0 And value.LastIndexOf("htm=""") < 0 And value.LastIndexOf("img") < 0 And value.LastIndexOf("inc") < 0 And value.LastIndexOf("comm") < 0 And value.LastIndexOf("same") < 0 And value.LastIndexOf("logo") < 0 Then
                         取到的参数 &= value & "=否是="
                         这次黑连接数量 += 1
                     End If

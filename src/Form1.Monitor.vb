@@ -48,7 +48,7 @@ Partial Public Class Form1
                                 End Using
                             End If
                             ' ym is used only as a substring test against each anchor.
-                            Dim ym As String = CStr(Utilities.IniFile.GetDomain(域名.Replace("http://", "").Replace("www.", "").Trim()))
+                            Dim ym As String = Utilities.IniFile.GetDomain(域名.Replace("http://", "").Replace("www.", "").Trim())
                             ' Matches only anchors whose href follows "<a " directly with a quote.
                             ' Lazy quantifiers keep each match to one anchor.
                             Dim re As String = "<a href=[" & Chr(34) & "'].*?>.*?</a>"
@@ -266,7 +266,6 @@ Partial Public Class Form1
             ' The minimized form leaves the taskbar and is hidden. It is shown again only through
             ' the tray icon or its menu.
             If Me.WindowState = FormWindowState.Minimized Then
-                Me.ShowInTaskbar = False
                 Me.ShowInTaskbar = False
                 Me.Hide()
             End If

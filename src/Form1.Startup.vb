@@ -192,7 +192,6 @@ Partial Public Class Form1
             If sdt1.Rows(0).Item(StringLookup.GetString(7908)) = True Then
                 最小化 = sdt1.Rows(0).Item(StringLookup.GetString(7922))
                 Me.ShowInTaskbar = False
-                Me.ShowInTaskbar = False
                 Me.Hide()
                 NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
                 NotifyIcon1.BalloonTipTitle = StringLookup.GetString(7936)

@@ -55,14 +55,6 @@ Namespace Global.Utilities
             Return Regex.Match(anchor, "href\s*=\s*[""']?([^""'\s>]*)", RegexOptions.IgnoreCase).Groups(1).Value
         End Function
 
-        Public Function ToLowerText(ByVal text As String) As String
-            Return text.ToLower()
-        End Function
-
-        Public Function ToLowerString(ByVal text As String) As String
-            Return text.ToLower()
-        End Function
-
         ''' <summary>
         ''' Applies a skin file's name to the main window's skin engine; "False" means no skin.
         ''' </summary>

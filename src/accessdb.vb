@@ -1,4 +1,3 @@
-Imports System.Text
 Imports System.Data.OleDb
 
 Public Class accessdb  'access类
@@ -55,12 +54,10 @@ Public Class accessdb  'access类
     End Function
 
     Shared Function 读取数据库(sqlstr As String) As DataTable  '读取sql
-        Dim sqlstr1 As New StringBuilder()
         Using sqlconn As New OleDbConnection
             sqlconn.ConnectionString = DB_CnStr()
             sqlconn.Open()
-            sqlstr1.Append(sqlstr)
-            Using comm As New OleDbCommand(sqlstr1.ToString, sqlconn)
+            Using comm As New OleDbCommand(sqlstr, sqlconn)
                 Dim ad As New OleDbDataAdapter(comm) '定义一个sqlDataAdapter
                 Dim ds As Object = New DataTable '定义一个dataset
                 ad.Fill(ds) '利用DataAdapter中SelectCommand的值把记录读到dataset中
@@ -71,13 +68,10 @@ Public Class accessdb  'access类
 
     Shared Function 执行数据库(sqlstr As String, ParamArray values() As Object) As Boolean   '执行sql
 
-        Dim sqlstr1 As New StringBuilder()
         Using sqlconn As New OleDbConnection
             sqlconn.ConnectionString = DB_CnStr()
             sqlconn.Open()
-            Dim sb As New StringBuilder()
-            sb.Append(sqlstr)
-            Using comm As New OleDbCommand(sb.ToString, sqlconn)
+            Using comm As New OleDbCommand(sqlstr, sqlconn)
                 For Each value As Object In values
                     comm.Parameters.AddWithValue("?", value)
                 Next

@@ -29,10 +29,9 @@ Public Class 疑黑连接
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         Try
 
-            Dim b As Object = ComboBox1.Text
             ' The whole text is selected so the new font covers all of it.
             RichTextBox1.SelectAll()
-            RichTextBox1.SelectionFont = New Font(CStr(b), RichTextBox1.Font.Size, FontStyle.Regular)
+            RichTextBox1.SelectionFont = New Font(ComboBox1.Text, RichTextBox1.Font.Size, FontStyle.Regular)
             RichTextBox1.SelectionLength = 0
         Catch ex As Exception
         End Try
