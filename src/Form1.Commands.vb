@@ -232,13 +232,13 @@ Partial Public Class Form1
             _checkCount = _checkCount + 1
 
             Dim bianma As String = DataGridView1.CurrentRow.Cells(Me.编码.Index).Value()
-            Dim shuzu As String = ""
+            Dim 网页源码 As String = ""
             Dim 域名 As String = DataGridView1.CurrentRow.Cells(网站域名.Index).Value()
-            Dim 上去的黑连接数量 As Integer = 0
+            Dim 上次黑连接数量 As Integer = 0
             Dim 这次黑连接数量 As Integer = 0
             Dim 网站名称 As String = DataGridView1.CurrentRow.Cells(Me.网站名称.Index).Value()
             Dim 网站id As Object = DataGridView1.CurrentRow.Cells(Me.网站id.Index).Value()
-            上去的黑连接数量 = DataGridView1.CurrentRow.Cells(外连.Index).Value()
+            上次黑连接数量 = DataGridView1.CurrentRow.Cells(外连.Index).Value()
             ' An empty encoding or domain skips the scan, but the check count has already been
             ' raised.
             If bianma <> "" And 域名 <> "" Then
@@ -257,7 +257,7 @@ Partial Public Class Form1
 
                     Using reader As StreamReader = New StreamReader(respStream, System.Text.Encoding.GetEncoding("GB2312"))
 
-                        shuzu = reader.ReadToEnd()
+                        网页源码 = reader.ReadToEnd()
                     End Using
                 Else
                     Dim wReq As WebRequest = System.Net.WebRequest.Create(域名)
@@ -265,7 +265,7 @@ Partial Public Class Form1
                     Dim wResp As WebResponse = wReq.GetResponse()
                     Dim respStream As Stream = wResp.GetResponseStream()
                     Using reader As StreamReader = New StreamReader(respStream, System.Text.Encoding.UTF8)
-                        shuzu = reader.ReadToEnd()
+                        网页源码 = reader.ReadToEnd()
                     End Using
                 End If
 
@@ -277,7 +277,7 @@ Partial Public Class Form1
                 ' case-insensitively, and the whole anchor text is tested below.
                 Dim pattern As String = "<a\s+.*?href\s*=\s*(.*?)>(.*?)</a>"
                 Dim regex As New Regex(pattern, RegexOptions.IgnoreCase)
-                Dim matches As MatchCollection = regex.Matches(shuzu)
+                Dim matches As MatchCollection = regex.Matches(网页源码)
                 Dim 取到的参数 As String = ""
                 Dim i As Integer
                 For i = 0 To matches.Count - 1
@@ -294,14 +294,14 @@ Partial Public Class Form1
 
                 ' Alerts only when this scan finds more than 3 suspicious links beyond the stored
                 ' count. With 10 stored, 14 opens the dialog and 13 does not.
-                If (这次黑连接数量 - 上去的黑连接数量) > 3 Then
+                If (这次黑连接数量 - 上次黑连接数量) > 3 Then
                     Dim 疑黑连接窗口 As New 疑黑连接
                     疑黑连接窗口.编码 = bianma
                     疑黑连接窗口.域名 = 域名
                     疑黑连接窗口.网站id = 网站id
                     疑黑连接窗口.网站名称.Text = 网站名称
                     疑黑连接窗口.本次连接数 = 这次黑连接数量
-                    疑黑连接窗口.上次连接数量 = 上去的黑连接数量
+                    疑黑连接窗口.上次连接数量 = 上次黑连接数量
                     疑黑连接窗口.连接 = 取到的参数
                     疑黑连接窗口.ShowDialog()
                 Else

@@ -19,7 +19,7 @@ Partial Public Class Form1
                     ' site only.
                     Try
                         Dim 编码 As String = DataGridView1.Rows(i).Cells(Me.编码.Index).Value.ToString()
-                        Dim 连接 As String = ""
+                        Dim 网页源码 As String = ""
                         Dim 域名 As String = DataGridView1.Rows(i).Cells(网站域名.Index).Value.ToString()
                         Dim 上次连接数量 As Integer = 0
                         Dim 本次连接数 As Integer = 0
@@ -37,14 +37,14 @@ Partial Public Class Form1
                                 webResponse = webRequest.GetResponse()
                                 Dim ricstream As Stream = webResponse.GetResponseStream
                                 Using sr As New StreamReader(ricstream, System.Text.Encoding.GetEncoding("GBK"))
-                                    连接 = sr.ReadToEnd()
+                                    网页源码 = sr.ReadToEnd()
                                 End Using
                             Else
                                 webRequest = System.Net.WebRequest.Create(域名)
                                 webResponse = webRequest.GetResponse()
                                 Dim ricstream As Stream = webResponse.GetResponseStream
                                 Using sr As New StreamReader(ricstream, System.Text.Encoding.UTF8)
-                                    连接 = sr.ReadToEnd()
+                                    网页源码 = sr.ReadToEnd()
                                 End Using
                             End If
                             ' ym is used only as a substring test against each anchor.
@@ -54,15 +54,15 @@ Partial Public Class Form1
                             Dim re As String = "<a href=[" & Chr(34) & "'].*?>.*?</a>"
                             Dim ri As New Regex(re, regexoptions.IgnoreCase)
                             '//取匹配项列表
-                            Dim sm As MatchCollection = ri.Matches(连接)
+                            Dim sm As MatchCollection = ri.Matches(网页源码)
                             Dim url As String = ""
                             For j As Integer = 0 To sm.Count - 1 '次循环找出所有符合条件字符串」 
-                                Dim vdq As String = sm(j).Value
+                                Dim anchor As String = sm(j).Value
                                 ' A link is counted only if it lacks the site's own domain, its href
                                 ' is not already in url, and it contains none of the listed fragments.
                                 ' url serves both as the de-duplication list and as the alert text.
-                                If (vdq.LastIndexOf(ym) < 0 And url.LastIndexOf(Utilities.IniFile.GetHref(vdq)) < 0 And vdq.LastIndexOf("publicnews") < 0 And vdq.LastIndexOf("<a/") < 0 And vdq.LastIndexOf("<a >") < 0 And vdq.LastIndexOf("<a  >") < 0 And vdq.LastIndexOf("<a js") < 0 And vdq.LastIndexOf("<a style") < 0 And vdq.LastIndexOf("<a U") < 0 And vdq.LastIndexOf("<a V") < 0 And vdq.LastIndexOf("<a bdsh") < 0 And vdq.LastIndexOf("<a &") < 0) Then
-                                    url = url & vdq & "<br />"
+                                If (anchor.LastIndexOf(ym) < 0 And url.LastIndexOf(Utilities.IniFile.GetHref(anchor)) < 0 And anchor.LastIndexOf("publicnews") < 0 And anchor.LastIndexOf("<a/") < 0 And anchor.LastIndexOf("<a >") < 0 And anchor.LastIndexOf("<a  >") < 0 And anchor.LastIndexOf("<a js") < 0 And anchor.LastIndexOf("<a style") < 0 And anchor.LastIndexOf("<a U") < 0 And anchor.LastIndexOf("<a V") < 0 And anchor.LastIndexOf("<a bdsh") < 0 And anchor.LastIndexOf("<a &") < 0) Then
+                                    url = url & anchor & "<br />"
                                     本次连接数 = 本次连接数 + 1
                                 End If
                             Next
